@@ -1,6 +1,7 @@
 Public Class Form1
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        seculc.quickgenmode = My.Application.CommandLineArgs.Contains("/quickgen")
         seculc.Show()
     End Sub
 

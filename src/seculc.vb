@@ -37,7 +37,7 @@ Public Class seculc
 
                 Form1.TextBox1.AppendText(System.Environment.NewLine & "[i] Connecting to cloud Verdane servers...")
 
-                My.Computer.Network.DownloadFile("https://www.verdane.example/instadl/ai/cbipfrdp/nextgen.inf", My.Computer.FileSystem.SpecialDirectories.Temp & "\cbip.wfb")
+                My.Computer.Network.DownloadFile(My.Settings.nextgenurl, My.Computer.FileSystem.SpecialDirectories.Temp & "\cbip.wfb")
                 Form1.TextBox1.AppendText(System.Environment.NewLine & "[i] Checking against db...")
 
 

@@ -37,6 +37,24 @@ Friend Module Ui
         Return condition()
     End Function
 
+    ' Runs the program as its Main does, until done holds or the time is up, then closes Form1.
+    ' Returns Form1's log when done held, Nothing when the time ran out.
+    Friend Function RunProgram(args As String(), done As Func(Of Boolean), Optional seconds As Double = 20) As String
+        Dim log As String = Nothing
+        Dim deadline = DateTime.Now.AddSeconds(seconds)
+        Dim watch = Answer(Of Global.callaVik.Form1)(Sub(main)
+                                                         If done() Then log = main.TextBox1.Text
+                                                         If log IsNot Nothing OrElse DateTime.Now > deadline Then main.Close()
+                                                     End Sub)
+        Global.callaVik.My.MyApplication.Main(args)
+        watch.Stop()
+        Return log
+    End Function
+
+    Friend Function IsOpen(Of T As Form)() As Boolean
+        Return Application.OpenForms.OfType(Of T)().Any()
+    End Function
+
     ' Answers each visible form of type T from a timer, so it also runs while a modal dialog
     ' holds the thread.
     Friend Function Answer(Of T As Form)(answerWith As Action(Of T)) As Timer
