@@ -5,16 +5,7 @@ Public Class StartTests
     <Fact>
     Public Sub StartOpensForm1AndTheSecureLoaderLogsItsLoad()
         OnUiThread(Sub()
-                       Dim log As String = Nothing
-                       Dim splashShown As Boolean
-                       Dim look = Answer(Of Form1)(Sub(main)
-                                                       log = main.TextBox1.Text
-                                                       splashShown = Forms.seculc.Visible
-                                                       main.Close()
-                                                   End Sub)
-                       Global.callaVik.My.MyApplication.Main(New String() {})
-                       look.Stop()
-                       Assert.True(splashShown)
+                       Dim log = RunProgram(New String() {}, Function() IsOpen(Of seculc)())
                        Assert.Contains("[i] Please wait while Secure Loader verifies...", log)
                        Assert.Contains("[i] Complete. Waiting for other tasks to complete before launch...", log)
                    End Sub)
