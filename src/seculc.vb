@@ -7,11 +7,11 @@ Public Class seculc
         Form1.TextBox1.AppendText(System.Environment.NewLine & "[>] Authate")
         Debug.Print("authate")
         Debug.Print("md5")
-        Dim guw As String = CreateMD5StringFromFile(System.IO.Directory.GetCurrentDirectory() & "\cbIPfRDP.exe")
+        Dim hash As String = CreateMD5StringFromFile(System.IO.Directory.GetCurrentDirectory() & "\cbIPfRDP.exe")
         If quickgenmode = True Then
             Form1.TextBox1.AppendText(System.Environment.NewLine & "[i] QuickGen for NextGen.wfb loaded...")
             My.Computer.FileSystem.WriteAllText(
-    "nextgen.wfb", System.Environment.NewLine & guw.ToString(), True)
+    "nextgen.wfb", System.Environment.NewLine & hash, True)
             MsgBox("QuickGen Mode success")
             Close()
         Else
@@ -41,20 +41,20 @@ Public Class seculc
                 Form1.TextBox1.AppendText(System.Environment.NewLine & "[i] Checking against db...")
 
 
-                Dim eec As String = My.Computer.FileSystem.ReadAllText(My.Computer.FileSystem.SpecialDirectories.Temp & "\cbip.wfb")
+                Dim hashList As String = My.Computer.FileSystem.ReadAllText(My.Computer.FileSystem.SpecialDirectories.Temp & "\cbip.wfb")
                 Form1.TextBox1.AppendText(System.Environment.NewLine & "[i] Verify...")
 
                 ' Contains is a case-sensitive substring test, so the list may hold hashes in any
                 ' layout, but entries must be uppercase hex to match.
-                If eec.Contains(guw) Then
+                If hashList.Contains(hash) Then
                     Form1.TextBox1.AppendText(System.Environment.NewLine & "[i] Verified successfully, launching now.")
                     Form1.startstop()
                     fout.Start()
                 Else
                     Form1.TextBox1.AppendText(System.Environment.NewLine & "[X] Couldn't verify this version. showing warning")
 
-                    Dim jll = New cbwarn
-                    jll.ShowDialog()
+                    Dim warning = New cbwarn
+                    warning.ShowDialog()
                     Close()
                 End If
             Catch ex As Exception
