@@ -1,5 +1,5 @@
 Public Class abiass
-    Public produtname = "callaVik"
+    Public productname = "callaVik"
     Public productvers = "v1.0.9"
 
     Private Sub abiass_Load(sender As Object, e As EventArgs) Handles MyBase.Load
